@@ -32,6 +32,7 @@ Public Class Form1
         ' Add files in the toilets folder to listview
         dir = New DirectoryInfo(mainpath & "\toilets")
         di = dir.GetFiles
+        Array.Sort(di, Function(a, b) String.Compare(a.Name, b.Name, StringComparison.OrdinalIgnoreCase))
         For Each fi In di
             ' Extensionless files are skipped before i is incremented, so i stays equal to the
             ' list index of the item just added.
@@ -65,8 +66,8 @@ Public Class Form1
         ComboBoxItem1.ComboBoxEx.ForeColor = Color.Black
 
         ' Load default empty and full icons to pictureboxes
-        PictureBox1.Image = Image.FromFile(mainpath & "\dfull.ico")
-        PictureBox2.Image = Image.FromFile(mainpath & "\dempty.ico")
+        PictureBox1.Image = Image.FromFile(Path.GetFullPath(mainpath & "\dfull.ico"))
+        PictureBox2.Image = Image.FromFile(Path.GetFullPath(mainpath & "\dempty.ico"))
 
         ' These numbers are what Apply writes if nothing is ever dropped on a slot.
         lastemptynum = 0
@@ -133,7 +134,7 @@ Public Class Form1
         End If
         ' With no selection the slot keeps both its picture and its number.
         If iconfilename = "" Then Exit Sub
-        PictureBox1.Image = Image.FromFile(mainpath & "\toilets\" & iconfilename)
+        PictureBox1.Image = Image.FromFile(Path.GetFullPath(mainpath & "\toilets\" & iconfilename))
         lastfull = iconfilename
     End Sub
 
@@ -198,7 +199,7 @@ Public Class Form1
             LVI = Nothing
         End If
         If iconfilename = "" Then Exit Sub
-        PictureBox2.Image = Image.FromFile(mainpath & "\toilets\" & iconfilename)
+        PictureBox2.Image = Image.FromFile(Path.GetFullPath(mainpath & "\toilets\" & iconfilename))
         lastempty = iconfilename
     End Sub
 
@@ -452,6 +453,16 @@ skipsound:
         If e.X > 125 And e.Y > 230 Then
             Process.Start("http://vendor.example/?page_id=1409")
         End If
+    End Sub
+
+    ' Mono neither scales MinimumSize with the form nor keeps an auto-sized form to it, as Windows does.
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MinimumSize = New Size(CInt(MinimumSize.Width * factor.Width), CInt(MinimumSize.Height * factor.Height))
+        MyBase.ScaleControl(factor, specified)
+    End Sub
+
+    Protected Overrides Sub SetBoundsCore(ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer, ByVal specified As BoundsSpecified)
+        MyBase.SetBoundsCore(x, y, Math.Max(width, MinimumSize.Width), Math.Max(height, MinimumSize.Height), specified)
     End Sub
 
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
