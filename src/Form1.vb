@@ -455,9 +455,9 @@ skipsound:
         End If
     End Sub
 
-    ' Mono neither scales MinimumSize with the form nor keeps an auto-sized form to it, as Windows does.
+    ' Mono neither scales MinimumSize with the form, as Windows does, nor keeps an auto-sized form to it.
     Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
-        MinimumSize = New Size(CInt(MinimumSize.Width * factor.Width), CInt(MinimumSize.Height * factor.Height))
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then MinimumSize = New Size(CInt(MinimumSize.Width * factor.Width), CInt(MinimumSize.Height * factor.Height))
         MyBase.ScaleControl(factor, specified)
     End Sub
 

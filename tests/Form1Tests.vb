@@ -28,6 +28,7 @@ Public Class Form1Tests
         Assert.That(form.ComboBoxItem1.ComboBoxEx.SelectedIndex, Iz.EqualTo(0))
         Assert.That({form.ComboBoxItem1.ComboBoxEx.Enabled, form.ButtonItem1.Enabled, form.ButtonItem7.Enabled, form.LabelItem5.Enabled}, Has.All.False)
         Assert.That(form.PictureBox3.Visible, Iz.True)
+        Assert.That(form.ExpandablePanel3.Bottom, Iz.LessThanOrEqualTo(form.Bar1.Top), "the status bar shows")
     End Sub
 
     <Test>
