@@ -11,7 +11,8 @@ Module Steps
 
     ''' <summary>
     ''' Clicks the toolbar button with the given text; each dialog that opens meanwhile is answered
-    ''' with the next button of answers, and one past them is closed. Returns what each dialog said (a form's type name for a form).
+    ''' with the next button of answers, and one past them is closed. Returns what each dialog said
+    ''' (a form's type name for a form).
     ''' </summary>
     Function Click(ByVal form As Form1, ByVal button As String, ByVal ParamArray answers As String()) As List(Of String)
         Dim said As New List(Of String), answered As New List(Of Form)
