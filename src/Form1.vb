@@ -217,7 +217,7 @@ Public Class Form1
     ''' Writes the icon numbers, caption and (when registered) the sound. It then refreshes the
     ''' shell and briefly opens the Recycle Bin window so it can close it.
     ''' </summary>
-    Private Sub ButtonItem3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
+    Private Sub ButtonItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
         Dim QuestionString As Integer
         QuestionString = MsgBox("This command will set the Recycle Bin icon and caption to your choices." & vbCr & vbCr & _
                                "Do you want to continue?", vbExclamation + vbYesNo, "Desktop Toilet")
@@ -435,7 +435,7 @@ skipsound:
         My.Computer.Audio.Play(x)
     End Sub
 
-    Private Sub ButtonItem1_Click_4(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem1.Click
+    Private Sub ButtonItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem1.Click
         My.Computer.Audio.Stop()
     End Sub
 
@@ -445,7 +445,7 @@ skipsound:
         lvwPathFiles.DoDragDrop(sender.ToString, DragDropEffects.Copy)
     End Sub
 
-    Private Sub lvwPathFiles_MouseUp1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvwPathFiles.MouseUp
+    Private Sub lvwPathFiles_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvwPathFiles.MouseUp
         On Error Resume Next
         If registered = 1 Then Exit Sub
         ' Coordinates are in the list view's client area. The check runs only when registered is
