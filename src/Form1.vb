@@ -25,15 +25,15 @@ Public Class Form1
         mainpath = My.Application.Info.DirectoryPath
         Dim i As Integer
         Dim dir As DirectoryInfo
-        Dim di As FileInfo()
+        Dim files As FileInfo()
         Dim fi As FileInfo
         Dim s As String
 
         ' Add files in the toilets folder to listview
         dir = New DirectoryInfo(mainpath & "\toilets")
-        di = dir.GetFiles
-        Array.Sort(di, Function(a, b) String.Compare(a.Name, b.Name, StringComparison.OrdinalIgnoreCase))
-        For Each fi In di
+        files = dir.GetFiles
+        Array.Sort(files, Function(a, b) String.Compare(a.Name, b.Name, StringComparison.OrdinalIgnoreCase))
+        For Each fi In files
             ' Extensionless files are skipped before i is incremented, so i stays equal to the
             ' list index of the item just added.
             If fi.Extension = String.Empty Then Continue For
@@ -218,11 +218,11 @@ Public Class Form1
     ''' shell and briefly opens the Recycle Bin window so it can close it.
     ''' </summary>
     Private Sub ButtonItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
-        Dim QuestionString As Integer
-        QuestionString = MsgBox("This command will set the Recycle Bin icon and caption to your choices." & vbCr & vbCr & _
+        Dim answer As Integer
+        answer = MsgBox("This command will set the Recycle Bin icon and caption to your choices." & vbCr & vbCr & _
                                "Do you want to continue?", vbExclamation + vbYesNo, "Desktop Toilet")
         System.Windows.Forms.Application.DoEvents()
-        If QuestionString = vbNo Then Exit Sub
+        If answer = vbNo Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
 
         Try
@@ -241,17 +241,17 @@ Public Class Form1
             rk.Close()
             ' With registered = 0 the sound value is left as it is.
             If registered = 0 Then GoTo skipsound
-            Dim x As String = ""
-            ' Any index other than 1 to 5, including -1 for no selection, leaves x empty. An empty
-            ' string is written as the sound.
-            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 0 Then x = ""
-            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 1 Then x = mainpath & "\flush1.wav"
-            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 2 Then x = mainpath & "\flush2.wav"
-            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 3 Then x = mainpath & "\flush3.wav"
-            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 4 Then x = mainpath & "\fart.wav"
-            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 5 Then x = mainpath & "\pee.wav"
+            Dim soundfile As String = ""
+            ' Any index other than 1 to 5, including -1 for no selection, leaves soundfile empty.
+            ' An empty string is written as the sound.
+            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 0 Then soundfile = ""
+            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 1 Then soundfile = mainpath & "\flush1.wav"
+            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 2 Then soundfile = mainpath & "\flush2.wav"
+            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 3 Then soundfile = mainpath & "\flush3.wav"
+            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 4 Then soundfile = mainpath & "\fart.wav"
+            If ComboBoxItem1.ComboBoxEx.SelectedIndex = 5 Then soundfile = mainpath & "\pee.wav"
             rk = Registry.CurrentUser.OpenSubKey("AppEvents\Schemes\Apps\Explorer\EmptyRecycleBin\.Current", True)
-            rk.SetValue("", x)
+            rk.SetValue("", soundfile)
             rk.Close()
 skipsound:
         Catch ex As Exception
@@ -285,7 +285,7 @@ skipsound:
         strTitle = TextBoxItem1.Text
         ' Only the seconds field is compared, so the window wraps at the minute: starting at
         ' second 57, the loop ends when the clock reads 0, not after 4 seconds.
-        Dim startdate As Long = DateTime.Now.Second
+        Dim startsecond As Long = DateTime.Now.Second
         Dim lHwnd As IntPtr
         Do
             ' Looks for the folder window titled with the caption just entered and closes it once
@@ -296,7 +296,7 @@ skipsound:
                 SendMessage(lHwnd, 274, CType(61536, IntPtr), CType(0, IntPtr))
                 Exit Do
             End If
-            If DateTime.Now.Second >= startdate + 4 Or DateTime.Now.Second < startdate Then Exit Do
+            If DateTime.Now.Second >= startsecond + 4 Or DateTime.Now.Second < startsecond Then Exit Do
             System.Windows.Forms.Application.DoEvents()
         Loop
 
@@ -310,11 +310,11 @@ skipsound:
     Private Sub ButtonItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem4.Click
         Dim mysystem32dir As String = System.Environment.GetFolderPath(Environment.SpecialFolder.System)
 
-        Dim QuestionString As Integer
-        QuestionString = MsgBox("This command will set the Recycle Bin icon and caption to the system default." & vbCr & vbCr & _
+        Dim answer As Integer
+        answer = MsgBox("This command will set the Recycle Bin icon and caption to the system default." & vbCr & vbCr & _
                                    "Do you want to continue?", vbExclamation + vbYesNo, "Desktop Toilet")
         System.Windows.Forms.Application.DoEvents()
-        If QuestionString = vbNo Then Exit Sub
+        If answer = vbNo Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
 
         Try
@@ -347,13 +347,13 @@ skipsound:
         System.Windows.Forms.Application.DoEvents()
         ' Pause of about 2 seconds, with the same minute-wrap rule as the Apply loop, before the
         ' refresh starts.
-        Dim waiter As Integer = 2
-        Dim startdate As Long = DateTime.Now.Second
-        Dim thisdate As Boolean
+        Dim waitseconds As Integer = 2
+        Dim startsecond As Long = DateTime.Now.Second
+        Dim waited As Boolean
         Do
             System.Windows.Forms.Application.DoEvents()
-            thisdate = DateTime.Now.Second >= startdate + waiter
-        Loop Until thisdate Or DateTime.Now.Second < startdate
+            waited = DateTime.Now.Second >= startsecond + waitseconds
+        Loop Until waited Or DateTime.Now.Second < startsecond
 
         Dim p As New Process
         With p
@@ -374,8 +374,8 @@ skipsound:
         End With
 
         Const m_strLib As String = "shell32.dll"
-        m_hUser32 = LoadLibrary(m_strLib)
-        If m_hUser32.Equals(IntPtr.Zero) Then
+        m_hShell32 = LoadLibrary(m_strLib)
+        If m_hShell32.Equals(IntPtr.Zero) Then
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
@@ -386,14 +386,14 @@ skipsound:
         Dim retVal As Integer
         ' The buffer holds 255 characters, but 254 are passed as the limit. The return value is
         ' the number of characters copied (0 on failure, giving an empty title).
-        retVal = LoadString(m_hUser32, 8964, strResource, 254)
+        retVal = LoadString(m_hShell32, 8964, strResource, 254)
         ' The library is freed at once, since the text already sits in strResource.
-        FreeLibrary(m_hUser32)
+        FreeLibrary(m_hShell32)
         Dim strTitle As String
         ' Cuts off the space padding left in the buffer.
         strTitle = Strings.Left(strResource, retVal)
         Dim lHwnd As IntPtr
-        Dim startdate2 As Long = DateTime.Now.Second
+        Dim startsecond2 As Long = DateTime.Now.Second
         Do
             lHwnd = FindWindow("CabinetWClass", strTitle)
             If lHwnd <> Nothing Then
@@ -401,7 +401,7 @@ skipsound:
                 SendMessage(lHwnd, 274, CType(61536, IntPtr), CType(0, IntPtr))
                 Exit Do
             End If
-            If DateTime.Now.Second >= startdate2 + 4 Or DateTime.Now.Second < startdate2 Then Exit Do
+            If DateTime.Now.Second >= startsecond2 + 4 Or DateTime.Now.Second < startsecond2 Then Exit Do
             System.Windows.Forms.Application.DoEvents()
         Loop
 
@@ -420,19 +420,19 @@ skipsound:
 
     Private Sub ButtonItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem7.Click
         On Error Resume Next
-        Dim x As String = ""
+        Dim soundfile As String = ""
         ' Index 0 ("None") has no file, so nothing is played.
         If ComboBoxItem1.ComboBoxEx.SelectedIndex = 0 Then
             Exit Sub
         End If
-        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 1 Then x = mainpath & "\flush1.wav"
-        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 2 Then x = mainpath & "\flush2.wav"
-        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 3 Then x = mainpath & "\flush3.wav"
-        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 4 Then x = mainpath & "\fart.wav"
-        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 5 Then x = mainpath & "\pee.wav"
+        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 1 Then soundfile = mainpath & "\flush1.wav"
+        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 2 Then soundfile = mainpath & "\flush2.wav"
+        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 3 Then soundfile = mainpath & "\flush3.wav"
+        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 4 Then soundfile = mainpath & "\fart.wav"
+        If ComboBoxItem1.ComboBoxEx.SelectedIndex = 5 Then soundfile = mainpath & "\pee.wav"
 
         ' Audio.Play with only a path plays in the background. ButtonItem1 stops it.
-        My.Computer.Audio.Play(x)
+        My.Computer.Audio.Play(soundfile)
     End Sub
 
     Private Sub ButtonItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem1.Click

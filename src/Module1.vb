@@ -8,7 +8,7 @@ Module Module1
     Public mainpath As String
     Public lastempty As String
     Public lastfull As String
-    Public m_hUser32 As IntPtr
+    Public m_hShell32 As IntPtr
 
     Public Declare Auto Function FindWindow Lib "user32" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
     Public Declare Auto Function SendMessage Lib "user32" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
