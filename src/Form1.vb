@@ -1,11 +1,6 @@
-Imports System.Runtime.InteropServices
 Imports System.IO
 Imports Microsoft.VisualBasic
-Imports System.TimeSpan
 Imports Microsoft.Win32
-Imports System.Drawing.Imaging
-Imports System.Threading.Thread
-Imports System.Environment
 
 
 ''' <summary>
@@ -27,7 +22,6 @@ Public Class Form1
         Dim dir As DirectoryInfo
         Dim files As FileInfo()
         Dim fi As FileInfo
-        Dim s As String
 
         ' Add files in the toilets folder to listview
         dir = New DirectoryInfo(mainpath & "\toilets")
@@ -37,8 +31,7 @@ Public Class Form1
             ' Extensionless files are skipped before i is incremented, so i stays equal to the
             ' list index of the item just added.
             If fi.Extension = String.Empty Then Continue For
-            s = mainpath & "\" & fi.Name
-            lvwPathFiles.Items.Add(fi.Name, s)
+            lvwPathFiles.Items.Add(fi.Name, mainpath & "\" & fi.Name)
             ' The n-th listed file gets the n-th image of ImageList2, so the folder's file order
             ' has to match the image list order.
             lvwPathFiles.Items(i).ImageIndex = i
@@ -90,7 +83,6 @@ Public Class Form1
         Dim iconfilename As String = ""
 
         If lvwPathFiles.SelectedItems.Count > 0 Then
-            LVI = lvwPathFiles.SelectedItems(0)
             For Each LVI In lvwPathFiles.SelectedItems
                 iconfilename = LVI.Text
                 lastfullnum = LVI.Index
@@ -129,8 +121,6 @@ Public Class Form1
                     End If
                 End If
             Next
-        Else
-            LVI = Nothing
         End If
         ' With no selection the slot keeps both its picture and its number.
         If iconfilename = "" Then Exit Sub
@@ -157,7 +147,6 @@ Public Class Form1
         Dim iconfilename As String = ""
 
         If lvwPathFiles.SelectedItems.Count > 0 Then
-            LVI = lvwPathFiles.SelectedItems(0)
             For Each LVI In lvwPathFiles.SelectedItems
                 iconfilename = LVI.Text
                 lastemptynum = LVI.Index
@@ -195,8 +184,6 @@ Public Class Form1
                     End If
                 End If
             Next
-        Else
-            LVI = Nothing
         End If
         If iconfilename = "" Then Exit Sub
         PictureBox2.Image = Image.FromFile(Path.GetFullPath(mainpath & "\toilets\" & iconfilename))
@@ -293,7 +280,7 @@ skipsound:
             lHwnd = FindWindow("CabinetWClass", strTitle)
             If lHwnd <> Nothing Then
                 ' WM_SYSCOMMAND, SC_CLOSE
-                SendMessage(lHwnd, 274, CType(61536, IntPtr), CType(0, IntPtr))
+                SendMessage(lHwnd, 274, CType(61536, IntPtr), IntPtr.Zero)
                 Exit Do
             End If
             If DateTime.Now.Second >= startsecond + 4 Or DateTime.Now.Second < startsecond Then Exit Do
@@ -308,8 +295,6 @@ skipsound:
     ''' refreshes the shell, then opens and closes the Recycle Bin window.
     ''' </summary>
     Private Sub ButtonItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem4.Click
-        Dim mysystem32dir As String = System.Environment.GetFolderPath(Environment.SpecialFolder.System)
-
         Dim answer As Integer
         answer = MsgBox("This command will set the Recycle Bin icon and caption to the system default." & vbCr & vbCr & _
                                    "Do you want to continue?", vbExclamation + vbYesNo, "Desktop Toilet")
@@ -333,9 +318,8 @@ skipsound:
             rk.SetValue("", "")
             rk.Close()
 
-            Dim x As String = ""
             rk = Registry.CurrentUser.OpenSubKey("AppEvents\Schemes\Apps\Explorer\EmptyRecycleBin\.Current", True)
-            rk.SetValue("", x)
+            rk.SetValue("", "")
             rk.Close()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
@@ -398,7 +382,7 @@ skipsound:
             lHwnd = FindWindow("CabinetWClass", strTitle)
             If lHwnd <> Nothing Then
                 ' WM_SYSCOMMAND, SC_CLOSE
-                SendMessage(lHwnd, 274, CType(61536, IntPtr), CType(0, IntPtr))
+                SendMessage(lHwnd, 274, CType(61536, IntPtr), IntPtr.Zero)
                 Exit Do
             End If
             If DateTime.Now.Second >= startsecond2 + 4 Or DateTime.Now.Second < startsecond2 Then Exit Do
